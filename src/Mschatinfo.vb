@@ -459,7 +459,7 @@ Public Class MsChatInfo
             End If
 
             If lstSounds.Items.Count = 0 Then
-                Exit Sub
+                'Do nothing
             ElseIf intCurSel = 0 Then
                 lstSounds.SelectedIndex = 0
             End If
