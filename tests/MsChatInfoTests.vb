@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Each test starts the real form on a registry that it writes itself (HOME and
 ''' MONO_REGISTRY_PATH point at fresh temporary folders, see tests/run) and works it through its
-''' controls. Every modal box is answered with OK by Answer.
+''' controls. Every modal box is answered with OK by PressOk.
 ''' </summary>
 Public Class MsChatInfoTests
     Implements IDisposable
@@ -9,6 +9,7 @@ Public Class MsChatInfoTests
     Const Location As String = "SOFTWARE\Microsoft\Microsoft Comic Chat"
     Dim Form As Global.MsChatInfo.MsChatInfo
     Dim Boxes As New List(Of String)
+    Dim Answerer As Timer
 
     Public Sub New()
         Registry.LocalMachine.DeleteSubKeyTree(Location, False)
@@ -17,6 +18,7 @@ Public Class MsChatInfoTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Form IsNot Nothing Then Form.Dispose()
+        If Answerer IsNot Nothing Then Answerer.Dispose()
     End Sub
 
     ''' <summary>Records an installation and the given name/value pairs as the user's settings.</summary>
@@ -33,11 +35,15 @@ Public Class MsChatInfoTests
         Return Registry.CurrentUser.OpenSubKey(Location).GetValue(name)
     End Function
 
-    ''' <summary>Shows a new form and waits past the media timer's first tick.</summary>
+    ''' <summary>Shows a new form and waits past the media timer's first tick. Until the test
+    ''' ends, PressOk answers every modal box.</summary>
     Private Sub Start()
         Dispose()
         Form = New Global.MsChatInfo.MsChatInfo()
-        Answer(Sub() Form.Show())
+        Answerer = New Timer With {.Interval = 300}
+        AddHandler Answerer.Tick, AddressOf PressOk
+        Answerer.Start()
+        Form.Show()
         Pump(1200)
     End Sub
 
@@ -58,23 +64,14 @@ Public Class MsChatInfoTests
         Return Nothing
     End Function
 
-    ''' <summary>Runs action, pressing OK on each modal box it opens; Boxes collects their captions.</summary>
-    Private Sub Answer(ByVal action As Action)
-        Dim tmr As New Timer With {.Interval = 300}
-        AddHandler tmr.Tick, Sub()
-                                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                     If f.Modal Then
-                                         Boxes.Add(f.Text)
-                                         FindOk(f).PerformClick()
-                                     End If
-                                 Next
-                             End Sub
-        tmr.Start()
-        Try
-            action()
-        Finally
-            tmr.Dispose()
-        End Try
+    ''' <summary>Presses OK on each open modal box; Boxes collects their captions.</summary>
+    Private Sub PressOk(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If f.Modal Then
+                Boxes.Add(f.Text)
+                FindOk(f).PerformClick()
+            End If
+        Next
     End Sub
 
     Private Sub Menu(ByVal item As String)
@@ -154,10 +151,10 @@ Public Class MsChatInfoTests
         Start()
         Menu("Media")
         Form.fldWavePath.SelectedPath = folder
-        Answer(Sub() Form.btnAddPath.PerformClick())
+        Form.btnAddPath.PerformClick()
         Assert.Equal(folder, Value("SoundPath"))
         Form.chkSubs.Checked = True
-        Answer(Sub() Form.btnAddPath.PerformClick())
+        Form.btnAddPath.PerformClick()
         Assert.Equal(folder & ";" & folder & "/one;" & folder & "/two", Value("SoundPath"))
         Assert.Equal("# Paths: 3", Form.lblPaths.Text)
         IO.Directory.Delete(folder, True)
@@ -224,7 +221,7 @@ Public Class MsChatInfoTests
         Try
             Install("AutoDownloadChars", 0)
             Start()
-            Answer(Sub() Form.btnEnableDlC.PerformClick())
+            Form.btnEnableDlC.PerformClick()
             Assert.Equal({"Warning: Microsoft Chat is running"}, Boxes)
             Assert.Equal(1, Value("AutoDownloadChars"))
         Finally
