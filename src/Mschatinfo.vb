@@ -352,6 +352,7 @@ Public Class MsChatInfo
                 btnMediaDisable.Visible = True
             End If
         End If
+        MyKey.Close()
 
         NumMediaPath() 'Shows # paths for different folders what you input it as...
 
@@ -519,6 +520,7 @@ Public Class MsChatInfo
                 MyKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(strLocation, True)
                 strKey = "SoundPath"
                 MyKey.SetValue(strKey, newSoundPath)
+                MyKey.Close()
             Catch exErrorMP As Exception
                 CommonErrorDialog(exErrorMP.ToString(), exErrorMP.Message.ToString(), "There was an error while attempting to alter the registry values the media path(s).")
             End Try
@@ -835,29 +837,34 @@ Public Class MsChatInfo
 
         System.Windows.Forms.MessageBox.Show(strErrorMsg, "An error has occurred", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
-        If System.IO.File.Exists(fileError) = False Then
-            sOutput = New System.IO.StreamWriter(fileError)
-            sOutput.WriteLine("***********************************")
-            sOutput.WriteLine("* Microsoft Chat Information Tool *")
-            sOutput.WriteLine("***********************************")
+        Try
+            If System.IO.File.Exists(fileError) = False Then
+                sOutput = New System.IO.StreamWriter(fileError)
+                sOutput.WriteLine("***********************************")
+                sOutput.WriteLine("* Microsoft Chat Information Tool *")
+                sOutput.WriteLine("***********************************")
+                sOutput.WriteLine()
+                sOutput.Close()
+            End If
+
+            sOutput = New System.IO.StreamWriter(fileError, True)
+            sOutput.WriteLine("Error occurred on: " & Now.Date.ToShortDateString & " at " & CDate(Now.TimeOfDay.ToString).ToShortTimeString)
+            sOutput.WriteLine()
+
+            sOutput.WriteLine("Details:")
+            sOutput.WriteLine(strErrToUser)
+            sOutput.WriteLine()
+            sOutput.WriteLine(strErrDesc)
+            sOutput.WriteLine()
+            sOutput.WriteLine(strErr)
+            sOutput.WriteLine("_____________________________________________________________")
+            sOutput.WriteLine("-------------------------------------------------------------")
             sOutput.WriteLine()
             sOutput.Close()
-        End If
-
-        sOutput = New System.IO.StreamWriter(fileError, True)
-        sOutput.WriteLine("Error occurred on: " & Now.Date.ToShortDateString & " at " & CDate(Now.TimeOfDay.ToString).ToShortTimeString)
-        sOutput.WriteLine()
-
-        sOutput.WriteLine("Details:")
-        sOutput.WriteLine(strErrToUser)
-        sOutput.WriteLine()
-        sOutput.WriteLine(strErrDesc)
-        sOutput.WriteLine()
-        sOutput.WriteLine(strErr)
-        sOutput.WriteLine("_____________________________________________________________")
-        sOutput.WriteLine("-------------------------------------------------------------")
-        sOutput.WriteLine()
-        sOutput.Close()
+        Catch exLog As Exception
+            ' The message is already shown. A log that can't be written, such as one in a
+            ' program folder the user may not write to, is left out.
+        End Try
     End Sub
 #End Region
 
