@@ -178,9 +178,9 @@ Public Class MsChatInfo
 
                 Dim strAutoChars As String
                 Dim strAutoBackground As String
-                Dim strChatPath As String
+                Dim strCharacter As String
                 Dim strBackground As String
-                Dim intUnitsWide As String
+                Dim strUnitsWide As String
 
                 strLocation = "SOFTWARE\Microsoft\Microsoft Comic Chat"
 
@@ -189,7 +189,7 @@ Public Class MsChatInfo
                 MyKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(strLocation)
                 strKey = "Character"
                 If Not MyKey.GetValue(strKey) Is Nothing Then
-                    strChatPath = MyKey.GetValue(strKey)
+                    strCharacter = MyKey.GetValue(strKey)
                 End If
 
                 strKey = "Backdrop"
@@ -199,7 +199,7 @@ Public Class MsChatInfo
 
                 strKey = "UnitsWide"
                 If Not MyKey.GetValue(strKey) Is Nothing Then
-                    intUnitsWide = MyKey.GetValue(strKey)
+                    strUnitsWide = MyKey.GetValue(strKey)
                 End If
 
                 strKey = "AutoDownloadChars"
@@ -235,9 +235,9 @@ Public Class MsChatInfo
                 tmrMedia.Enabled = True
 
                 lblChatPath.Text = ChatPath & "\"
-                lblCharacter.Text = strChatPath & ".avb"
+                lblCharacter.Text = strCharacter & ".avb"
                 lblBackground.Text = strBackground
-                lblUnitsWide.Text = intUnitsWide
+                lblUnitsWide.Text = strUnitsWide
                 lblAutoC.Text = strAutoChars
                 lblAutoB.Text = strAutoBackground
 
@@ -707,12 +707,12 @@ Public Class MsChatInfo
         CheckMSChatRunning()
 
         Dim strRes As String
-        Dim strFrames As Integer
+        Dim intFrames As Integer
         Dim intPanelSize As Integer
 
         strRes = ddlRes.SelectedItem
         ' ddlFrames holds boxed Integers added by ddlRes_SelectedIndexChanged.
-        strFrames = CShort(ddlFrames.SelectedItem)
+        intFrames = CInt(ddlFrames.SelectedItem)
 
         'Have to take each resolution/frame and find the correct pixels
         'for best fit.
@@ -721,19 +721,19 @@ Public Class MsChatInfo
             ' intPanelSize is never left at 0. For 800x600, counts 3 and 4 share one size; for
             ' 960x600, counts 2 and 3 do.
             Case "800x600"
-                If strFrames = 2 Then
+                If intFrames = 2 Then
                     intPanelSize = 4702
                 Else
                     intPanelSize = 3086
                 End If
             Case "960x600"
-                If strFrames = 4 Then
+                If intFrames = 4 Then
                     intPanelSize = 2556
                 Else
                     intPanelSize = 3906
                 End If
             Case "1024x768"
-                Select Case strFrames
+                Select Case intFrames
                     Case 2
                         intPanelSize = 5144
                     Case 3
@@ -744,7 +744,7 @@ Public Class MsChatInfo
                         intPanelSize = 2700
                 End Select
             Case "1152x864"
-                Select Case strFrames
+                Select Case intFrames
                     Case 2
                         intPanelSize = 5324
                     Case 3
@@ -755,7 +755,7 @@ Public Class MsChatInfo
                         intPanelSize = 2708
                 End Select
             Case "1280x800"
-                Select Case strFrames
+                Select Case intFrames
                     Case 2
                         intPanelSize = 6067
                     Case 3
@@ -766,7 +766,7 @@ Public Class MsChatInfo
                         intPanelSize = 2716
                 End Select
             Case "1280x1024"
-                Select Case strFrames
+                Select Case intFrames
                     Case 2
                         intPanelSize = 5541
                     Case 3
@@ -782,11 +782,11 @@ Public Class MsChatInfo
             strLocation = "SOFTWARE\Microsoft\Microsoft Comic Chat"
             MyKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(strLocation)
             ' Integers are stored as DWORDs, and Form1_Load shows UnitsWide as text.
-            MyKey.SetValue("UnitsWide", strFrames)
+            MyKey.SetValue("UnitsWide", intFrames)
             MyKey.SetValue("UPNLHeight", intPanelSize)
             MyKey.SetValue("UPNLWidth", intPanelSize)
             MyKey.Close()
-            lblUnitsWide.Text = strFrames.ToString()
+            lblUnitsWide.Text = intFrames.ToString()
         Catch exErrorFr As Exception
             CommonErrorDialog(exErrorFr.ToString(), exErrorFr.Message.ToString(), "There was an error while attempting ot alter the registry values for this setting")
         End Try
