@@ -63,7 +63,7 @@ Public Class MsChatInfo
                 btnEnableDlC.Visible = False
                 btnDisableDlC.Visible = True
             Catch exErorrCA As Exception
-                CommonErrorDialog(exErorrCA.ToString(), exErorrCA.Message.ToString(), "There was an error while attempting to enable character downloads.")
+                CommonErrorDialog(exErorrCA.ToString(), exErorrCA.Message, "There was an error while attempting to enable character downloads.")
             End Try
         End If
         If Setting = "Background" Then
@@ -75,7 +75,7 @@ Public Class MsChatInfo
                 btnEnableDlB.Visible = False
                 btnDisableDlB.Visible = True
             Catch exErorrBA As Exception
-                CommonErrorDialog(exErorrBA.ToString(), exErorrBA.Message.ToString(), "There was an error while attempting to enable background downloads.")
+                CommonErrorDialog(exErorrBA.ToString(), exErorrBA.Message, "There was an error while attempting to enable background downloads.")
             End Try
         End If
 
@@ -98,7 +98,7 @@ Public Class MsChatInfo
                 btnEnableDlC.Visible = True
                 btnDisableDlC.Visible = False
             Catch exErrorCD As Exception
-                CommonErrorDialog(exErrorCD.ToString(), exErrorCD.Message.ToString(), "There was an error while attempting to disable character downloads.")
+                CommonErrorDialog(exErrorCD.ToString(), exErrorCD.Message, "There was an error while attempting to disable character downloads.")
             End Try
 
         End If
@@ -111,7 +111,7 @@ Public Class MsChatInfo
                 btnEnableDlB.Visible = True
                 btnDisableDlB.Visible = False
             Catch exErrorBD As Exception
-                CommonErrorDialog(exErrorBD.ToString(), exErrorBD.Message.ToString(), "There was an error while attempting to disable background downloads.")
+                CommonErrorDialog(exErrorBD.ToString(), exErrorBD.Message, "There was an error while attempting to disable background downloads.")
             End Try
         End If
 
@@ -248,7 +248,7 @@ Public Class MsChatInfo
 
             End If
         Catch exErorr As Exception
-            CommonErrorDialog(exErorr.ToString(), exErorr.Message.ToString(), "There was an error while attempting to retrieve the main details of your Microsoft Chat installation.")
+            CommonErrorDialog(exErorr.ToString(), exErorr.Message, "There was an error while attempting to retrieve the main details of your Microsoft Chat installation.")
         End Try
     End Sub 'Form1_Load
 #End Region
@@ -309,7 +309,7 @@ Public Class MsChatInfo
             strKey = "SoundPath"
             strSoundPath = MyKey.GetValue(strKey)
         Catch exErorSnd As Exception
-            CommonErrorDialog(exErorSnd.ToString(), exErorSnd.Message.ToString(), "There was an error while attempting to retrieve the current media paths")
+            CommonErrorDialog(exErorSnd.ToString(), exErorSnd.Message, "There was an error while attempting to retrieve the current media paths")
             strSoundPath = Nothing
             Exit Sub
         End Try
@@ -502,7 +502,7 @@ Public Class MsChatInfo
                 MyKey.SetValue(strKey, "")
                 MyKey.Close()
             Catch exErrorRV As Exception
-                CommonErrorDialog(exErrorRV.ToString(), exErrorRV.Message.ToString(), "There was an error while attempting to alter the registry values the media path(s).")
+                CommonErrorDialog(exErrorRV.ToString(), exErrorRV.Message, "There was an error while attempting to alter the registry values the media path(s).")
             End Try
 
         Else
@@ -522,7 +522,7 @@ Public Class MsChatInfo
                 MyKey.SetValue(strKey, newSoundPath)
                 MyKey.Close()
             Catch exErrorMP As Exception
-                CommonErrorDialog(exErrorMP.ToString(), exErrorMP.Message.ToString(), "There was an error while attempting to alter the registry values the media path(s).")
+                CommonErrorDialog(exErrorMP.ToString(), exErrorMP.Message, "There was an error while attempting to alter the registry values the media path(s).")
             End Try
         End If
 
@@ -546,10 +546,10 @@ Public Class MsChatInfo
         If intResult = DialogResult.OK Then 'This means the user selected a folder, and chose the 'okay' button
 
             Dim strEntry As String
-            strEntry = fldWavePath.SelectedPath.ToString()
+            strEntry = fldWavePath.SelectedPath
 
             Dim bolFolderDupe As Boolean
-            bolFolderDupe = CheckFolderDupe(fldWavePath.SelectedPath.ToString())
+            bolFolderDupe = CheckFolderDupe(fldWavePath.SelectedPath)
 
             If bolFolderDupe = False Then
                 lstSounds.Items.Add(strEntry)
@@ -560,7 +560,7 @@ Public Class MsChatInfo
                 Dim strDir() As String
                 Dim strFolders As String
 
-                strDir = System.IO.Directory.GetDirectories(fldWavePath.SelectedPath.ToString())
+                strDir = System.IO.Directory.GetDirectories(fldWavePath.SelectedPath)
 
                 For Each strFolders In strDir
                     bolFolderDupe = CheckFolderDupe(strFolders)
@@ -788,7 +788,7 @@ Public Class MsChatInfo
             MyKey.Close()
             lblUnitsWide.Text = intFrames.ToString()
         Catch exErrorFr As Exception
-            CommonErrorDialog(exErrorFr.ToString(), exErrorFr.Message.ToString(), "There was an error while attempting ot alter the registry values for this setting")
+            CommonErrorDialog(exErrorFr.ToString(), exErrorFr.Message, "There was an error while attempting ot alter the registry values for this setting")
         End Try
 
     End Sub 'btnChangeFrames_Click
@@ -808,7 +808,7 @@ Public Class MsChatInfo
         intCount = 0
 
         For inti = 1 To intLen
-            If Mid(Path, inti, 1).ToString = ";" Then
+            If Mid(Path, inti, 1) = ";" Then
                 intCount = intCount + 1
             End If
         Next
