@@ -62,8 +62,8 @@ Public Class MsChatInfo
                 lblAutoC.Text = "Enabled"
                 btnEnableDlC.Visible = False
                 btnDisableDlC.Visible = True
-            Catch exErorrCA As Exception
-                CommonErrorDialog(exErorrCA.ToString(), exErorrCA.Message, "There was an error while attempting to enable character downloads.")
+            Catch exErrorCA As Exception
+                CommonErrorDialog(exErrorCA.ToString(), exErrorCA.Message, "There was an error while attempting to enable character downloads.")
             End Try
         End If
         If Setting = "Background" Then
@@ -74,8 +74,8 @@ Public Class MsChatInfo
                 lblAutoB.Text = "Enabled"
                 btnEnableDlB.Visible = False
                 btnDisableDlB.Visible = True
-            Catch exErorrBA As Exception
-                CommonErrorDialog(exErorrBA.ToString(), exErorrBA.Message, "There was an error while attempting to enable background downloads.")
+            Catch exErrorBA As Exception
+                CommonErrorDialog(exErrorBA.ToString(), exErrorBA.Message, "There was an error while attempting to enable background downloads.")
             End Try
         End If
 
@@ -247,8 +247,8 @@ Public Class MsChatInfo
                 lstMenu.SelectedIndex = 0
 
             End If
-        Catch exErorr As Exception
-            CommonErrorDialog(exErorr.ToString(), exErorr.Message, "There was an error while attempting to retrieve the main details of your Microsoft Chat installation.")
+        Catch exError As Exception
+            CommonErrorDialog(exError.ToString(), exError.Message, "There was an error while attempting to retrieve the main details of your Microsoft Chat installation.")
         End Try
     End Sub 'Form1_Load
 #End Region
@@ -281,11 +281,11 @@ Public Class MsChatInfo
     End Sub 'btnDisableDLB_
 #End Region
 
-#Region " btnClose_Click "
+#Region " btnExit_Click "
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Me.Close()
-    End Sub 'btnClose_Click
+    End Sub 'btnExit_Click
 #End Region
 
 #Region " tmrMedia_Tick "
@@ -308,8 +308,8 @@ Public Class MsChatInfo
             MyKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(strLocation)
             strKey = "SoundPath"
             strSoundPath = MyKey.GetValue(strKey)
-        Catch exErorSnd As Exception
-            CommonErrorDialog(exErorSnd.ToString(), exErorSnd.Message, "There was an error while attempting to retrieve the current media paths")
+        Catch exErrorSnd As Exception
+            CommonErrorDialog(exErrorSnd.ToString(), exErrorSnd.Message, "There was an error while attempting to retrieve the current media paths")
             strSoundPath = Nothing
             Exit Sub
         End Try
