@@ -310,7 +310,6 @@ Public Class MsChatInfo
             strSoundPath = MyKey.GetValue(strKey)
         Catch exErrorSnd As Exception
             CommonErrorDialog(exErrorSnd.ToString(), exErrorSnd.Message, "There was an error while attempting to retrieve the current media paths")
-            strSoundPath = Nothing
             Exit Sub
         End Try
 
